@@ -1,0 +1,66 @@
+Imports System.IO
+
+Namespace TML_Installer
+Module XML_Doesn_t_Exist
+    Dim part1 = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+    Dim part2 = "\Microsoft\FSX\exe.xml"
+    Dim part3 As String = part1 + part2
+
+    ''' <summary>
+    ''' This appends a whole launch document with one entry whose Disabled is False. AppendText
+    ''' creates the file if it is missing. If the file exists, the text goes after its current
+    ''' content.
+    ''' </summary>
+    Function xmldexist_1(ByVal p1 As String)
+        Dim fx = part3
+        Dim sw As StreamWriter = File.AppendText(fx)
+        ' The doubled quotes produce the attribute quotes: <SimBase.Document Type="Launch"
+        ' version="1,0">.
+        sw.WriteLine("<SimBase.Document Type=" & """" & "Launch" & """" & " version=" & """" & "1,0" & """" & ">")
+        sw.WriteLine("  <Descr>Launch</Descr>")
+        sw.WriteLine("  <Filename>EXE.xml</Filename>")
+        sw.WriteLine("  <Disabled>False</Disabled>")
+        sw.WriteLine("  <Launch.ManualLoad>False</Launch.ManualLoad>")
+        sw.WriteLine("  <Launch.Addon>")
+        sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
+        sw.WriteLine("    <Disabled>False</Disabled>")
+        sw.WriteLine("    <ManualLoad>False</ManualLoad>")
+        ' For p1 "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so p1 must not
+        ' end in a backslash.
+        sw.WriteLine("    <Path>" & p1 & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("  </Launch.Addon>")
+        sw.WriteLine("</SimBase.Document>")
+        sw.Close()
+        ' The writer is closed first, so the appended text is flushed before it is read back.
+        Dim sr As StreamReader = File.OpenText(fx)
+        Dim s As String = sr.ReadToEnd
+        sr.Close()
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' This is the same as xmldexist_1, except the entry is written with Disabled True.
+    ''' </summary>
+    Function xmldexist_0(ByVal p1 As String)
+        Dim fx = part3
+        Dim sw As StreamWriter = File.AppendText(fx)
+        sw.WriteLine("<SimBase.Document Type=" & """" & "Launch" & """" & " version=" & """" & "1,0" & """" & ">")
+        sw.WriteLine("  <Descr>Launch</Descr>")
+        sw.WriteLine("  <Filename>EXE.xml</Filename>")
+        sw.WriteLine("  <Disabled>False</Disabled>")
+        sw.WriteLine("  <Launch.ManualLoad>False</Launch.ManualLoad>")
+        sw.WriteLine("  <Launch.Addon>")
+        sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
+        sw.WriteLine("    <Disabled>True</Disabled>")
+        sw.WriteLine("    <ManualLoad>False</ManualLoad>")
+        sw.WriteLine("    <Path>" & p1 & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("  </Launch.Addon>")
+        sw.WriteLine("</SimBase.Document>")
+        sw.Close()
+        Dim sr As StreamReader = File.OpenText(fx)
+        Dim s As String = sr.ReadToEnd
+        sr.Close()
+        Return 0
+    End Function
+End Module
+End Namespace
