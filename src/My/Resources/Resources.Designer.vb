@@ -119,9 +119,9 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Byte[].
         '''</summary>
-        Friend ReadOnly Property Frosty_Software_Controls() As Byte()
+        Friend ReadOnly Property BelroTor_Controls() As Byte()
             Get
-                Dim obj As Object = ResourceManager.GetObject("Frosty_Software_Controls", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("BelroTor_Controls", resourceCulture)
                 Return CType(obj,Byte())
             End Get
         End Property
