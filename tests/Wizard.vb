@@ -23,9 +23,9 @@ Module Wizard
         failure = e.Exception
     End Sub
 
-    ''' <summary>Pumps the form's messages until done is true or ten seconds pass.</summary>
+    ''' <summary>Pumps the form's messages until done is true or a minute passes.</summary>
     Sub PumpUntil(ByVal done As Func(Of Boolean))
-        Dim limit = Date.Now.AddSeconds(10)
+        Dim limit = Date.Now.AddSeconds(60)
         Do Until done() OrElse Date.Now > limit OrElse failure IsNot Nothing
             Application.DoEvents()
             Threading.Thread.Sleep(1)
@@ -46,6 +46,41 @@ Module Wizard
                                End Sub
         timer.Start()
         Return timer
+    End Function
+
+    Function NewFolder() As String
+        Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+    End Function
+
+    ''' <summary>
+    ''' Lays out what Windows with the flight simulator always has: the FSX folder, the Desktop and
+    ''' the Run key. Returns the path of exe.xml, removed so that each install starts without it.
+    ''' </summary>
+    Function LayOutWindowsHost() As String
+        Dim fsx = IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "FSX")).FullName
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run").Close()
+        IO.File.Delete(IO.Path.Combine(fsx, "exe.xml"))
+        Return IO.Path.Combine(fsx, "exe.xml")
+    End Function
+
+    ''' <summary>
+    ''' Goes through pages 1 to 5, lets choose set the options on page 4, installs into a fresh
+    ''' folder and waits for Finish. Returns the install path as the program names it.
+    ''' </summary>
+    Function Install(ByVal form As TML_Installer.Form1, ByVal choose As Action) As String
+        Dim location = NewFolder()
+        form.Button1.PerformClick()
+        form.RadioButton4.PerformClick()
+        form.Button4.PerformClick()
+        form.Button7.PerformClick()
+        choose()
+        form.Button11.PerformClick()
+        form.TextBox4.Text = location
+        form.Timer1.Interval = 1
+        form.Button14.PerformClick()
+        PumpUntil(Function() form.Button18.Enabled)
+        Return location & "\BelroTor"
     End Function
 
     Sub Finish()

@@ -84,7 +84,7 @@ Public Class WizardTests
     <Fact>
     Public Sub InstallAppendsBelroTorToTheChosenFolder()
         Dim form = Start()
-        Dim chosen = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim chosen = NewFolder()
         form.TabControl1.SelectTab(4)
         form.FolderBrowserDialog1.SelectedPath = chosen
         Answer("Browse For Folder", Sub(dialog) dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())

@@ -488,9 +488,9 @@ Public Class Form1
                 ' xmldexist_1.
                 XML_Already_Exists.xmla_1(fpath)
             ElseIf (CheckBox4.Checked = True) Then
-                XML_Doesn_t_Exist.xmldexist_0(fpath)
-            Else
                 XML_Doesn_t_Exist.xmldexist_1(fpath)
+            Else
+                XML_Doesn_t_Exist.xmldexist_0(fpath)
             End If
 
             If (CheckBox4.Checked = True) Then

@@ -10,14 +10,14 @@ Module XMLWrite
 
     ''' <summary>
     ''' This adds an entry whose Disabled text is p. It returns 0 without writing when the file text
-    ''' contains "checklist.exe" anywhere.
+    ''' contains the editor's "tml.exe" anywhere.
     ''' </summary>
     Function XMLWriter(ByVal runpath As String, ByVal p As String)
         Dim sr1 As String
         Using sr As New System.IO.StreamReader(part3)
             sr1 = sr.ReadToEnd
         End Using
-        If sr1.Contains("checklist.exe") Then
+        If sr1.Contains("tml.exe") Then
             Return 0
         Else
             Dim xmlstring As New XmlDocument

@@ -58,9 +58,9 @@ Module XML_Already_Exists
                 If nname <> "Texture Max Load Editor" Then
                     fFound = False
                     If Form1.CheckBox4.Checked = True Then
-                        XMLWriter(parth, "True")
-                    ElseIf Form1.CheckBox4.Checked = False Then
                         XMLWriter(parth, "False")
+                    ElseIf Form1.CheckBox4.Checked = False Then
+                        XMLWriter(parth, "True")
                     End If
                 End If
             End If
