@@ -49,7 +49,7 @@ Module Wizard
     End Function
 
     Function NewFolder() As String
-        Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Return IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), IO.Path.GetRandomFileName())).FullName
     End Function
 
     ''' <summary>
