@@ -33,8 +33,8 @@ Module Wizard
         If failure IsNot Nothing Then Throw New Exception("The form failed", failure)
     End Sub
 
-    ''' <summary>Runs answer on the first open window titled caption while a modal call blocks.</summary>
-    Function Answer(ByVal caption As String, ByVal answerIt As Action(Of Form)) As Timer
+    ''' <summary>Runs answerIt on the window titled caption once it opens, while a modal call blocks.</summary>
+    Sub Answer(ByVal caption As String, ByVal answerIt As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In New ArrayList(Application.OpenForms)
@@ -45,8 +45,7 @@ Module Wizard
                                    Next
                                End Sub
         timer.Start()
-        Return timer
-    End Function
+    End Sub
 
     Function NewFolder() As String
         Return IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), IO.Path.GetRandomFileName())).FullName
