@@ -34,6 +34,7 @@ Public Class InstallTests
         Assert.Equal(fpath & ",1,0,0,0,4,0,0,1,1,1", settingsSeen)
         Dim uninstallSeen = String.Join(",", From name In {"DisplayIcon", "DisplayName", "NoModify", "NoRepair", "UninstallString"} Select Value(Uninstall, name))
         Assert.Equal(program & "\tml.exe,Texture Max Load Editor v1.2,1,1," & program & "\Uninstaller.exe", uninstallSeen)
+        Assert.Equal({"False"}, EditorDisabled())
         Assert.Equal(26, form.output.Items.Count)
         Assert.Equal("Install Complete!", form.output.Items(25))
         Assert.Equal(25, form.output.SelectedIndex)
@@ -59,20 +60,22 @@ Public Class InstallTests
         "<Launch.Addon><Name>B</Name><Disabled>False</Disabled><Path>b.exe</Path></Launch.Addon></SimBase.Document>"
     Private Const EditorListed = "<SimBase.Document Type=""Launch"" version=""1,0""><Launch.Addon><Name>Texture Max Load Editor</Name><Disabled>False</Disabled><Path>tml.exe</Path></Launch.Addon></SimBase.Document>"
 
-    <Theory>
-    <InlineData(Nothing, True, "False")>
-    <InlineData(Nothing, False, "True")>
-    <InlineData(OtherAddOns, False, "True")>
-    <InlineData(EditorListed, False, "True")>
-    Public Sub LaunchWithFsxWritesOneEntryForTheEditor(ByVal before As String, ByVal launch As Boolean, ByVal disabled As String)
-        If before IsNot Nothing Then File.WriteAllText(exeXml, before)
-        Install(form, Sub() form.CheckBox4.Checked = launch)
+    ''' <summary>The Disabled flags of the editor's entries in exe.xml.</summary>
+    Private Function EditorDisabled() As String()
         Dim doc As New Xml.XmlDocument
         doc.Load(exeXml)
-        Dim entries = doc.SelectNodes("//Launch.Addon[Name='Texture Max Load Editor']")
-        Assert.Equal(1, entries.Count)
-        Assert.Equal(disabled, entries(0).SelectSingleNode("Disabled").InnerText)
-        Assert.Equal(If(launch, "1", "0"), Value(Settings, "App_FS"))
+        Return (From entry As Xml.XmlNode In doc.SelectNodes("//Launch.Addon[Name='Texture Max Load Editor']") Select entry.SelectSingleNode("Disabled").InnerText).ToArray()
+    End Function
+
+    <Theory>
+    <InlineData(Nothing)>
+    <InlineData(OtherAddOns)>
+    <InlineData(EditorListed)>
+    Public Sub WithoutLaunchWithFsxTheOneEditorEntryIsDisabled(ByVal before As String)
+        If before IsNot Nothing Then File.WriteAllText(exeXml, before)
+        Install(form, Sub() form.CheckBox4.Checked = False)
+        Assert.Equal({"True"}, EditorDisabled())
+        Assert.Equal("0", Value(Settings, "App_FS"))
     End Sub
 
     <Fact>
