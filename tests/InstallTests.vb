@@ -79,6 +79,15 @@ Public Class InstallTests
     End Sub
 
     <Fact>
+    Public Sub TheEntryAddedAfterOtherAddOnsHoldsAFolderWithAnAmpersand()
+        File.WriteAllText(exeXml, OtherAddOns)
+        Dim fpath = Install(form, Sub() Return, "Sims & Tools")
+        Dim doc As New Xml.XmlDocument
+        doc.Load(exeXml)
+        Assert.Equal(fpath & "\Texture Max Load Editor\tml.exe", doc.SelectSingleNode("//Launch.Addon[Name='Texture Max Load Editor']/Path").InnerText)
+    End Sub
+
+    <Fact>
     Public Sub RunWhenWindowsStartsAddsTheRunValue()
         Dim fpath = Install(form, Sub() form.CheckBox5.Checked = True)
         Assert.Equal(fpath & "\Texture Max Load Editor\tml.exe", Value("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows\CurrentVersion\Run", "Texture Max Load Editor"))

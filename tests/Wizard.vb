@@ -64,11 +64,11 @@ Module Wizard
     End Function
 
     ''' <summary>
-    ''' Goes through pages 1 to 5, lets choose set the options on page 4, installs into a fresh
-    ''' folder and waits for Finish. Returns the install path as the program names it.
+    ''' Goes through pages 1 to 5, lets choose set the options on page 4, installs into folder in
+    ''' a fresh folder and waits for Finish. Returns the install path as the program names it.
     ''' </summary>
-    Function Install(ByVal form As TML_Installer.Form1, ByVal choose As Action) As String
-        Dim location = NewFolder()
+    Function Install(ByVal form As TML_Installer.Form1, ByVal choose As Action, Optional ByVal folder As String = "") As String
+        Dim location = IO.Path.Combine(NewFolder(), folder)
         form.Button1.PerformClick()
         form.RadioButton4.PerformClick()
         form.Button4.PerformClick()

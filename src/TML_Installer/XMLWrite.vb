@@ -25,21 +25,22 @@ Module XMLWrite
             xmlstring.Load(part3)
             Dim xnav As XPathNavigator = xmlstring.CreateNavigator
             xnav.MoveToChild("SimBase.Document", "")
-            xnav.MoveToChild("Launch.Addon", "")
-            ' The new element becomes the next sibling of the first Launch.Addon. MoveToFollowing
-            ' then steps onto it, so the children land inside it.
-            xnav.InsertAfter("<Launch.Addon></Launch.Addon>")
+            ' The new element becomes the next sibling of the first Launch.Addon, or the only child
+            ' of a document with none. MoveToFollowing then steps onto it, so the children land
+            ' inside it.
+            If xnav.MoveToChild("Launch.Addon", "") Then
+                xnav.InsertAfter("<Launch.Addon></Launch.Addon>")
+            Else
+                xnav.AppendChild("<Launch.Addon></Launch.Addon>")
+            End If
             xnav.MoveToFollowing("Launch.Addon", "")
             xnav.AppendChild("<Name>Texture Max Load Editor</Name>")
             xnav.AppendChild("<Disabled>" + p + "</Disabled>")
             xnav.AppendChild("<ManualLoad>False</ManualLoad>")
-            xnav.AppendChild("<Path>" + runpath + "\Texture Max Load Editor\tml.exe</Path>")
+            xnav.AppendChild("<Path>" + System.Security.SecurityElement.Escape(runpath) + "\Texture Max Load Editor\tml.exe</Path>")
             xnav.MoveToParent()
-            ' Only the root element's OuterXml is written over the file, so anything before the
-            ' root is dropped.
-            Using sw As New StreamWriter(part3)
-                sw.Write(xnav.OuterXml)
-            End Using
+            ' The whole document is saved, so its declaration and encoding stay.
+            xmlstring.Save(part3)
         End If
         Return 0
     End Function

@@ -51,20 +51,17 @@ Module XML_Already_Exists
                         End If
                     End If
                 End If
-            Else
-                ' XMLWriter runs once for each differently named entry met before a match. Two
-                ' other add-ons listed first mean two calls. A file with no Launch.Addon at all
-                ' gets no write.
-                If nname <> "Texture Max Load Editor" Then
-                    fFound = False
-                    If Form1.CheckBox4.Checked = True Then
-                        XMLWriter(parth, "False")
-                    ElseIf Form1.CheckBox4.Checked = False Then
-                        XMLWriter(parth, "True")
-                    End If
-                End If
             End If
         Next
+        ' XMLWriter runs once, after the whole list, and only when no entry is named for the
+        ' editor. A file with no Launch.Addon at all gets the entry too.
+        If fFound = False Then
+            If Form1.CheckBox4.Checked = True Then
+                XMLWriter(parth, "False")
+            ElseIf Form1.CheckBox4.Checked = False Then
+                XMLWriter(parth, "True")
+            End If
+        End If
         Return 0
     End Function
 End Module

@@ -27,7 +27,7 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("    <ManualLoad>False</ManualLoad>")
         ' For p1 "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so p1 must not
         ' end in a backslash.
-        sw.WriteLine("    <Path>" & p1 & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(p1) & "\Texture Max Load Editor\tml.exe" & "</Path>")
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
@@ -53,7 +53,7 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
         sw.WriteLine("    <Disabled>True</Disabled>")
         sw.WriteLine("    <ManualLoad>False</ManualLoad>")
-        sw.WriteLine("    <Path>" & p1 & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(p1) & "\Texture Max Load Editor\tml.exe" & "</Path>")
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
