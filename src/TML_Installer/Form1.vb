@@ -446,15 +446,15 @@ Public Class Form1
         ElseIf count = 200 Then
             ' Writes to specific points in the registry.
             ' It will write the strings it needs.
-            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor")
+            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor").Close()
             ' CreateSubKey opens the key if it already exists, so a reinstall does not fail here.
-            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Texture Max Load Editor")
+            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Texture Max Load Editor").Close()
             output.Items.Add("Create String: HKEY_LOCAL_MACHINE\SOFTWARE\BelroTor")
             Label28.Text = "Creating Registry Strings"
             Progress.Value = "75"
             Default_Install.AutoB()
         ElseIf count = 210 Then
-            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor\Utilities")
+            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor\Utilities").Close()
             ' The uninstall entry is built across counts 200 to 270 from DisplayIcon, DisplayName,
             ' NoModify, NoRepair and UninstallString. NoModify is written only when CheckBox4 is
             ' checked.
@@ -465,7 +465,7 @@ Public Class Form1
             Progress.Value = "77"
             Default_Install.AutoB()
         ElseIf count = 225 Then
-            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor\Utilities\Texture Max Load Editor")
+            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\BelroTor\Utilities\Texture Max Load Editor").Close()
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Texture Max Load Editor", _
                                           "DisplayName", "Texture Max Load Editor v1.2")
             output.Items.Add("Create String: HKEY_LOCAL_MACHINE\SOFTWARE\Texture Max Load Editor")
@@ -496,11 +496,12 @@ Public Class Form1
             If (CheckBox4.Checked = True) Then
                 Update_Disabled_Status.UpdateDisabled(fpath)
                 ' Registry.SetValue with a String writes a string value, so flags such as App_FS
-                ' are stored as the text "0" or "1", not as numbers.
+                ' are stored as the text "0" or "1". Windows reads NoModify and NoRepair as numbers, so
+                ' these are passed as Integer and stored as DWORD values.
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\BelroTor\Utilities\Texture Max Load Editor", _
                                               "App_FS", "1")
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Texture Max Load Editor", _
-                              "NoModify", "1")
+                              "NoModify", 1)
                 output.Items.Add("Create Key: App_FS = 1")
                 Label28.Text = "Creating Registry Keys"
                 Progress.Value = "81"
@@ -534,11 +535,12 @@ Public Class Form1
                 Progress.Value = "82"
                 Default_Install.AutoB()
             End If
+            regkey.Close()
         ElseIf count = 265 Then
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\BelroTor\Utilities\Texture Max Load Editor", _
                                               "Auto_Enabled", "0")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Texture Max Load Editor", _
-                          "NoRepair", "1")
+                          "NoRepair", 1)
             output.Items.Add("Create Key: Auto_Enabled = 0")
             Label28.Text = "Creating Registry Keys"
             Progress.Value = "83"
