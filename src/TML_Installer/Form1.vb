@@ -477,12 +477,12 @@ Public Class Form1
             ' This checks if the exe.xml file exists, in FSX.
             ' If it isn't, it will create an exe.xml file for FSX.
 
-            Dim fsxxml As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-            Dim Sobject As String = "\Microsoft\FSX\exe.xml"
-            Dim object1 As String = (fsxxml + Sobject)
+            Dim appData As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+            Dim exeXml As String = "\Microsoft\FSX\exe.xml"
+            Dim exeXmlPath As String = (appData + exeXml)
 
             ' The first sub creates the exe.xml file.
-            If File.Exists(object1) Then
+            If File.Exists(exeXmlPath) Then
                 ' An existing exe.xml always takes the xmla_1 route, whatever CheckBox4 says. Only
                 ' when the file is absent does CheckBox4 choose between xmldexist_0 and
                 ' xmldexist_1.

@@ -4,26 +4,26 @@ Imports System.Xml.XPath
 
 Namespace TML_Installer
 Module XMLWrite
-    Dim part1 = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-    Dim part2 = "\Microsoft\FSX\exe.xml"
-    Dim part3 As String = part1 + part2
+    Dim appData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+    Dim exeXml = "\Microsoft\FSX\exe.xml"
+    Dim exeXmlPath As String = appData + exeXml
 
     ''' <summary>
-    ''' This adds an entry whose Disabled text is p. It returns 0 without writing when the file text
-    ''' contains the editor's "tml.exe" anywhere.
+    ''' This adds an entry with disabled as its Disabled text. It returns 0 without writing when the
+    ''' file text contains the editor's "tml.exe" anywhere.
     ''' </summary>
-    Function XMLWriter(ByVal runpath As String, ByVal p As String)
-        Dim sr1 As String
-        Using sr As New System.IO.StreamReader(part3)
-            sr1 = sr.ReadToEnd
+    Function XMLWriter(ByVal installPath As String, ByVal disabled As String)
+        Dim fileText As String
+        Using sr As New System.IO.StreamReader(exeXmlPath)
+            fileText = sr.ReadToEnd
         End Using
-        If sr1.Contains("tml.exe") Then
+        If fileText.Contains("tml.exe") Then
             Return 0
         Else
-            Dim xmlstring As New XmlDocument
-            xmlstring.XmlResolver = Nothing
-            xmlstring.Load(part3)
-            Dim xnav As XPathNavigator = xmlstring.CreateNavigator
+            Dim XD As New XmlDocument
+            XD.XmlResolver = Nothing
+            XD.Load(exeXmlPath)
+            Dim xnav As XPathNavigator = XD.CreateNavigator
             xnav.MoveToChild("SimBase.Document", "")
             ' The new element becomes the next sibling of the first Launch.Addon, or the only child
             ' of a document with none. MoveToFollowing then steps onto it, so the children land
@@ -35,12 +35,12 @@ Module XMLWrite
             End If
             xnav.MoveToFollowing("Launch.Addon", "")
             xnav.AppendChild("<Name>Texture Max Load Editor</Name>")
-            xnav.AppendChild("<Disabled>" + p + "</Disabled>")
+            xnav.AppendChild("<Disabled>" + disabled + "</Disabled>")
             xnav.AppendChild("<ManualLoad>False</ManualLoad>")
-            xnav.AppendChild("<Path>" + System.Security.SecurityElement.Escape(runpath) + "\Texture Max Load Editor\tml.exe</Path>")
+            xnav.AppendChild("<Path>" + System.Security.SecurityElement.Escape(installPath) + "\Texture Max Load Editor\tml.exe</Path>")
             xnav.MoveToParent()
             ' The whole document is saved, so its declaration and encoding stay.
-            xmlstring.Save(part3)
+            XD.Save(exeXmlPath)
         End If
         Return 0
     End Function

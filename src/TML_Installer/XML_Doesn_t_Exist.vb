@@ -2,17 +2,17 @@ Imports System.IO
 
 Namespace TML_Installer
 Module XML_Doesn_t_Exist
-    Dim part1 = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-    Dim part2 = "\Microsoft\FSX\exe.xml"
-    Dim part3 As String = part1 + part2
+    Dim appData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+    Dim exeXml = "\Microsoft\FSX\exe.xml"
+    Dim exeXmlPath As String = appData + exeXml
 
     ''' <summary>
     ''' This appends a whole launch document with one entry whose Disabled is False. AppendText
     ''' creates the file if it is missing. If the file exists, the text goes after its current
     ''' content.
     ''' </summary>
-    Function xmldexist_1(ByVal p1 As String)
-        Dim fx = part3
+    Function xmldexist_1(ByVal installPath As String)
+        Dim fx = exeXmlPath
         Dim sw As StreamWriter = File.AppendText(fx)
         ' The doubled quotes produce the attribute quotes: <SimBase.Document Type="Launch"
         ' version="1,0">.
@@ -25,9 +25,9 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
         sw.WriteLine("    <Disabled>False</Disabled>")
         sw.WriteLine("    <ManualLoad>False</ManualLoad>")
-        ' For p1 "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so p1 must not
+        ' For installPath "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so installPath must not
         ' end in a backslash.
-        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(p1) & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(installPath) & "\Texture Max Load Editor\tml.exe" & "</Path>")
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
@@ -41,8 +41,8 @@ Module XML_Doesn_t_Exist
     ''' <summary>
     ''' This is the same as xmldexist_1, except the entry is written with Disabled True.
     ''' </summary>
-    Function xmldexist_0(ByVal p1 As String)
-        Dim fx = part3
+    Function xmldexist_0(ByVal installPath As String)
+        Dim fx = exeXmlPath
         Dim sw As StreamWriter = File.AppendText(fx)
         sw.WriteLine("<SimBase.Document Type=" & """" & "Launch" & """" & " version=" & """" & "1,0" & """" & ">")
         sw.WriteLine("  <Descr>Launch</Descr>")
@@ -53,7 +53,7 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
         sw.WriteLine("    <Disabled>True</Disabled>")
         sw.WriteLine("    <ManualLoad>False</ManualLoad>")
-        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(p1) & "\Texture Max Load Editor\tml.exe" & "</Path>")
+        sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(installPath) & "\Texture Max Load Editor\tml.exe" & "</Path>")
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
