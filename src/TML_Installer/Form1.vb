@@ -426,7 +426,7 @@ Public Class Form1
             ' Creates and writes to the Help files
             File.WriteAllBytes(fpath + "\Texture Max Load Editor\Help\Manual.pdf", My.Resources.Manual)
             File.WriteAllText(fpath + "\Texture Max Load Editor\Help\License Agreement.txt", My.Resources.License_Agreement)
-            File.WriteAllText((fpath + "\Texture Max Load Editor\Help\Readme.txt"), My.Resources.Readme)
+            File.WriteAllText(fpath + "\Texture Max Load Editor\Help\Readme.txt", My.Resources.Readme)
             output.Items.Add("Copy File: " + fpath + "\Texture Max Load Editor\Help\Manual.pdf")
             Label28.Text = fpath + "\Texture Max Load Editor\Help\Manual.pdf"
             Progress.Value = "55"
@@ -607,7 +607,7 @@ Public Class Form1
             If (CheckBox3.Checked = True) Then
                 '    Create the start menu shortcuts.
                 Dim wshShell As Object = CreateObject("WScript.Shell")
-                Dim startMenu As String = wshShell.SpecialFolders(("startmenu"))
+                Dim startMenu As String = wshShell.SpecialFolders("startmenu")
                 wshShell = Nothing
 
                 ' This creates the folders needed for the start menu
@@ -616,7 +616,7 @@ Public Class Form1
 
                 'Manual
                 Dim wshShell1 As Object = CreateObject("WScript.Shell")
-                Dim startMenu1 As String = wshShell1.SpecialFolders(("startmenu"))
+                Dim startMenu1 As String = wshShell1.SpecialFolders("startmenu")
                 ' Save writes the .lnk file at this path. The target does not have to exist yet,
                 ' so these shortcuts can point at files written by later steps.
                 Dim manualshortcut As IWshShortcut = _

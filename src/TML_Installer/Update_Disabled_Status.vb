@@ -7,7 +7,7 @@ Module Update_Disabled_Status
     Dim new2 = "\Microsoft\FSX\"
     Dim appData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
     Dim exeXml = "\Microsoft\FSX\exe.xml"
-    Dim exeXmlPath = appData + exeXml.ToString
+    Dim exeXmlPath = appData + exeXml
 
     ''' <summary>
     ''' If exe.xml is missing it is first created from the bundled exe text, then updated in place.
@@ -31,10 +31,9 @@ Module Update_Disabled_Status
         XD.Load(exeXmlPath)
         Dim xnList As XmlNodeList = XD.SelectNodes("//Launch.Addon")
         For Each XN As XmlNode In xnList
-            Dim xAttr As XmlNode = XN.Attributes.GetNamedItem("Name")
             ' Each Launch.Addon must have its name as the first child and its flag as the second,
             ' or this indexing throws.
-            Dim addonName As String = XN.ChildNodes.Item(0).InnerText.ToString
+            Dim addonName As String = XN.ChildNodes.Item(0).InnerText
             If addonName = "Texture Max Load Editor" Then 'If the name is tml do this, otherwise do nothing'
                 fFound = True
                 Dim disabled As String = XN.ChildNodes.Item(1).InnerText

@@ -5,7 +5,7 @@ Module XML_Already_Exists
     Dim paths As String
     Dim appData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
     Dim exeXml = "\Microsoft\FSX\exe.xml"
-    Dim exeXmlPath = appData + exeXml.ToString
+    Dim exeXmlPath = appData + exeXml
 
     ''' <summary>
     ''' Only the first entry named Texture Max Load Editor is changed. The loop stops once that
@@ -18,8 +18,7 @@ Module XML_Already_Exists
         XD.Load(exeXmlPath)
         Dim xnList As XmlNodeList = XD.SelectNodes("//Launch.Addon")
         For Each XN As XmlNode In xnList
-            Dim xAttr As XmlNode = XN.Attributes.GetNamedItem("Name")
-            Dim addonName As String = XN.ChildNodes.Item(0).InnerText.ToString
+            Dim addonName As String = XN.ChildNodes.Item(0).InnerText
             If addonName = "Texture Max Load Editor" Then 'If the name is tml do this, otherwise do nothing'
                 Dim disabled As String = XN.ChildNodes.Item(1).InnerText
                 fFound = True

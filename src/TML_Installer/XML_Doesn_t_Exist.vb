@@ -12,8 +12,7 @@ Module XML_Doesn_t_Exist
     ''' content.
     ''' </summary>
     Function xmldexist_1(ByVal installPath As String)
-        Dim fx = exeXmlPath
-        Dim sw As StreamWriter = File.AppendText(fx)
+        Dim sw As StreamWriter = File.AppendText(exeXmlPath)
         ' The doubled quotes produce the attribute quotes: <SimBase.Document Type="Launch"
         ' version="1,0">.
         sw.WriteLine("<SimBase.Document Type=" & """" & "Launch" & """" & " version=" & """" & "1,0" & """" & ">")
@@ -31,10 +30,6 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
-        ' The writer is closed first, so the appended text is flushed before it is read back.
-        Dim sr As StreamReader = File.OpenText(fx)
-        Dim s As String = sr.ReadToEnd
-        sr.Close()
         Return 0
     End Function
 
@@ -42,8 +37,7 @@ Module XML_Doesn_t_Exist
     ''' This is the same as xmldexist_1, except the entry is written with Disabled True.
     ''' </summary>
     Function xmldexist_0(ByVal installPath As String)
-        Dim fx = exeXmlPath
-        Dim sw As StreamWriter = File.AppendText(fx)
+        Dim sw As StreamWriter = File.AppendText(exeXmlPath)
         sw.WriteLine("<SimBase.Document Type=" & """" & "Launch" & """" & " version=" & """" & "1,0" & """" & ">")
         sw.WriteLine("  <Descr>Launch</Descr>")
         sw.WriteLine("  <Filename>EXE.xml</Filename>")
@@ -57,9 +51,6 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
         sw.Close()
-        Dim sr As StreamReader = File.OpenText(fx)
-        Dim s As String = sr.ReadToEnd
-        sr.Close()
         Return 0
     End Function
 End Module
