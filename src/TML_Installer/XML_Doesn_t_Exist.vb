@@ -24,8 +24,8 @@ Module XML_Doesn_t_Exist
         sw.WriteLine("    <Name>Texture Max Load Editor</Name>")
         sw.WriteLine("    <Disabled>False</Disabled>")
         sw.WriteLine("    <ManualLoad>False</ManualLoad>")
-        ' For installPath "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so installPath must not
-        ' end in a backslash.
+        ' For installPath "C:\Games" this gives C:\Games\Texture Max Load Editor\tml.exe, so
+        ' installPath must not end in a backslash.
         sw.WriteLine("    <Path>" & System.Security.SecurityElement.Escape(installPath) & "\Texture Max Load Editor\tml.exe" & "</Path>")
         sw.WriteLine("  </Launch.Addon>")
         sw.WriteLine("</SimBase.Document>")
